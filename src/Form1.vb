@@ -1,0 +1,53 @@
+Imports System.IO
+Public Class Form1
+    Private Sub btnBloquear_Click(sender As Object, e As EventArgs) Handles btnBloquear.Click
+        Try
+            Dim GUID = ".{2559a1f2-21d7-11d4-bdaf-00c04f60b9f0}"
+            ' RenameDirectory takes a bare name, so the attrib paths below only match when
+            ' txtNomePasta is the last segment of txtPastaDestino.
+            My.Computer.FileSystem.RenameDirectory(txtPastaDestino.Text, txtNomePasta.Text & GUID)
+            Shell("attrib +s +h """ & txtPastaDestino.Text & GUID & "\*.*"" /S /D")
+            Shell("attrib +s +h """ & txtPastaDestino.Text & GUID & """ /S /D")
+
+            MessageBox.Show("Pasta Bloqueada com sucesso.")
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
+    End Sub
+
+    Private Sub btnDesbloquear_Click(sender As Object, e As EventArgs) Handles btnDesbloquear.Click
+        Try
+            Dim GUID = ".{2559a1f2-21d7-11d4-bdaf-00c04f60b9f0}"
+            Shell("attrib -s -h """ & txtPastaDestino.Text & GUID & """ /S /D")
+            Shell("attrib -s -h """ & txtPastaDestino.Text & GUID & "\*.*"" /S /D")
+            ' Shell returns without waiting for attrib to finish, so this pause lets the
+            ' attributes clear before the rename.
+            Threading.Thread.Sleep(1000)
+            My.Computer.FileSystem.RenameDirectory(txtPastaDestino.Text & GUID, txtNomePasta.Text)
+
+            MessageBox.Show("Pasta Desbloqueada com sucesso.")
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
+    End Sub
+
+    Private Sub btnProcurar_Click(sender As Object, e As EventArgs) Handles btnProcurar.Click
+        Try
+            fbd1.ShowDialog()
+            txtPastaDestino.Text = fbd1.SelectedPath
+            Dim nomePasta = Path.GetFileName(fbd1.SelectedPath)
+            txtNomePasta.Text = nomePasta
+
+            ' Picking an already locked folder gives its plain path and name, which unlocking
+            ' appends the identifier to.
+            txtPastaDestino.Text = txtPastaDestino.Text.Replace(".{2559a1f2-21d7-11d4-bdaf-00c04f60b9f0}", "")
+            txtNomePasta.Text = txtNomePasta.Text.Replace(".{2559a1f2-21d7-11d4-bdaf-00c04f60b9f0}", "")
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
+    End Sub
+
+    Private Sub btnSair_Click(sender As Object, e As EventArgs) Handles btnSair.Click
+        Me.Close()
+    End Sub
+End Class
