@@ -1,5 +1,3 @@
-Imports Bloqueando_Pastas
-
 ' Drives Form1 as its user does: the buttons are clicked and the windows they open (the folder
 ' browser, the message box) are answered. Bloquear and Desbloquear need stubs/ first on PATH.
 Public Class Form1Tests
@@ -52,9 +50,8 @@ Public Class Form1Tests
         Using janela = Preenchida(pasta)
             Assert.Equal("Pasta Bloqueada com sucesso.", Clicar(janela.btnBloquear))
         End Using
-        Dim marcados = {bloqueada, bloqueada & "/a.txt", bloqueada & "/Sub", bloqueada & "/Sub/b.txt"}
-        Threading.SpinWait.SpinUntil(Function() marcados.All(Function(p) Atributos(p) = "SH"), 5000)
-        Assert.All(marcados, Sub(p) Assert.Equal("SH", Atributos(p)))
+        Threading.SpinWait.SpinUntil(Function() Itens(bloqueada).All(Function(p) Atributos(p) = "SH"), 5000)
+        Assert.All(Itens(bloqueada), Sub(p) Assert.Equal("SH", Atributos(p)))
         Assert.False(IO.Directory.Exists(pasta))
         Assert.Equal("", Atributos(IO.Path.GetDirectoryName(pasta) & "/Outra"))
     End Sub
@@ -64,11 +61,11 @@ Public Class Form1Tests
         Dim pasta = PastaDeTeste()
         Using janela = Preenchida(pasta)
             Clicar(janela.btnBloquear)
-            Threading.SpinWait.SpinUntil(Function() Atributos(pasta & GUID & "/Sub/b.txt") = "SH", 5000)
+            Threading.SpinWait.SpinUntil(Function() Itens(pasta & GUID).All(Function(p) Atributos(p) = "SH"), 5000)
             Assert.Equal("Pasta Desbloqueada com sucesso.", Clicar(janela.btnDesbloquear))
         End Using
         Assert.False(IO.Directory.Exists(pasta & GUID))
-        Assert.All({pasta, pasta & "/a.txt", pasta & "/Sub", pasta & "/Sub/b.txt"}, Sub(p) Assert.Equal("", Atributos(p)))
+        Assert.All(Itens(pasta), Sub(p) Assert.Equal("", Atributos(p)))
     End Sub
 
     <Fact>
@@ -77,7 +74,9 @@ Public Class Form1Tests
         Using janela = Preenchida(pasta)
             janela.txtPastaDestino.Text = ""
             janela.txtNomePasta.Text = ""
-            Assert.NotEqual("Pasta Bloqueada com sucesso.", Clicar(janela.btnBloquear))
+            Dim aviso = Clicar(janela.btnBloquear)
+            Assert.NotNull(aviso)
+            Assert.NotEqual("Pasta Bloqueada com sucesso.", aviso)
         End Using
         Assert.True(IO.Directory.Exists(pasta))
         Assert.Equal("", Atributos(pasta))
@@ -91,6 +90,11 @@ Public Class Form1Tests
         IO.File.WriteAllText(raiz & "/Pasta/a.txt", "a")
         IO.File.WriteAllText(raiz & "/Pasta/Sub/b.txt", "b")
         Return raiz & "/Pasta"
+    End Function
+
+    ' The folder and all it holds.
+    Private Function Itens(pasta As String) As String()
+        Return {pasta, pasta & "/a.txt", pasta & "/Sub", pasta & "/Sub/b.txt"}
     End Function
 
     Private Function Preenchida(pasta As String) As Form1
