@@ -6,8 +6,8 @@ Public Class Form1
             ' RenameDirectory takes a bare name, so the attrib paths below only match when
             ' txtNomePasta is the last segment of txtPastaDestino.
             My.Computer.FileSystem.RenameDirectory(txtPastaDestino.Text, txtNomePasta.Text & GUID)
-            Shell("attrib +s +h """ & txtPastaDestino.Text & GUID & "\*.*"" /S /D")
-            Shell("attrib +s +h """ & txtPastaDestino.Text & GUID & """ /S /D")
+            Shell("attrib +s +h """ & txtPastaDestino.Text & GUID & "\*.*"" /S /D", , True)
+            Shell("attrib +s +h """ & txtPastaDestino.Text & GUID & """ /S /D", , True)
 
             MessageBox.Show("Pasta Bloqueada com sucesso.")
         Catch ex As Exception
@@ -18,11 +18,8 @@ Public Class Form1
     Private Sub btnDesbloquear_Click(sender As Object, e As EventArgs) Handles btnDesbloquear.Click
         Try
             Dim GUID = ".{2559a1f2-21d7-11d4-bdaf-00c04f60b9f0}"
-            Shell("attrib -s -h """ & txtPastaDestino.Text & GUID & """ /S /D")
-            Shell("attrib -s -h """ & txtPastaDestino.Text & GUID & "\*.*"" /S /D")
-            ' Shell returns without waiting for attrib to finish, so this pause lets the
-            ' attributes clear before the rename.
-            Threading.Thread.Sleep(1000)
+            Shell("attrib -s -h """ & txtPastaDestino.Text & GUID & """ /S /D", , True)
+            Shell("attrib -s -h """ & txtPastaDestino.Text & GUID & "\*.*"" /S /D", , True)
             My.Computer.FileSystem.RenameDirectory(txtPastaDestino.Text & GUID, txtNomePasta.Text)
 
             MessageBox.Show("Pasta Desbloqueada com sucesso.")
@@ -33,7 +30,7 @@ Public Class Form1
 
     Private Sub btnProcurar_Click(sender As Object, e As EventArgs) Handles btnProcurar.Click
         Try
-            fbd1.ShowDialog()
+            If fbd1.ShowDialog() <> DialogResult.OK Then Exit Sub
             txtPastaDestino.Text = fbd1.SelectedPath
             Dim nomePasta = Path.GetFileName(fbd1.SelectedPath)
             txtNomePasta.Text = nomePasta

@@ -45,27 +45,26 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub Bloquear_renomeia_e_marca_a_pasta_e_o_que_ela_tem()
-        Dim pasta = PastaDeTeste()
+        Dim pasta = PastaDeTeste(3000)
         Dim bloqueada = pasta & GUID
         Using janela = Preenchida(pasta)
             Assert.Equal("Pasta Bloqueada com sucesso.", Clicar(janela.btnBloquear))
         End Using
-        Threading.SpinWait.SpinUntil(Function() Itens(bloqueada).All(Function(p) Atributos(p) = "SH"), 5000)
         Assert.All(Itens(bloqueada), Sub(p) Assert.Equal("SH", Atributos(p)))
+        Assert.Equal(3004 * 2, Atributos(bloqueada, "-R ").Length)
         Assert.False(IO.Directory.Exists(pasta))
         Assert.Equal("", Atributos(IO.Path.GetDirectoryName(pasta) & "/Outra"))
     End Sub
 
     <Fact>
     Public Sub Desbloquear_devolve_o_nome_e_limpa_as_marcas()
-        Dim pasta = PastaDeTeste()
+        Dim pasta = PastaDeTeste(3000)
         Using janela = Preenchida(pasta)
             Clicar(janela.btnBloquear)
-            Threading.SpinWait.SpinUntil(Function() Itens(pasta & GUID).All(Function(p) Atributos(p) = "SH"), 5000)
             Assert.Equal("Pasta Desbloqueada com sucesso.", Clicar(janela.btnDesbloquear))
         End Using
         Assert.False(IO.Directory.Exists(pasta & GUID))
-        Assert.All(Itens(pasta), Sub(p) Assert.Equal("", Atributos(p)))
+        Assert.Equal("", Atributos(pasta, "-R "))
     End Sub
 
     <Fact>
@@ -82,13 +81,17 @@ Public Class Form1Tests
         Assert.Equal("", Atributos(pasta))
     End Sub
 
-    ' A folder "Pasta" holding a.txt and Sub/b.txt, with a folder "Outra" beside it.
-    Private Function PastaDeTeste() As String
+    ' A folder "Pasta" holding a.txt, Sub/b.txt and as many more files as asked (enough to keep attrib
+    ' busy for seconds), with a folder "Outra" beside it.
+    Private Function PastaDeTeste(Optional mais As Integer = 0) As String
         Dim raiz = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
         IO.Directory.CreateDirectory(raiz & "/Pasta/Sub")
         IO.Directory.CreateDirectory(raiz & "/Outra")
         IO.File.WriteAllText(raiz & "/Pasta/a.txt", "a")
         IO.File.WriteAllText(raiz & "/Pasta/Sub/b.txt", "b")
+        For i = 1 To mais
+            IO.File.WriteAllText(raiz & "/Pasta/" & i & ".txt", "")
+        Next
         Return raiz & "/Pasta"
     End Function
 
@@ -122,9 +125,10 @@ Public Class Form1Tests
         Return mensagem
     End Function
 
-    ' The letters that stubs/attrib keeps for the path, as getfattr reads them.
-    Private Function Atributos(caminho As String) As String
-        Dim info As New ProcessStartInfo("getfattr", "--only-values -n user.attrib """ & caminho & """") With {
+    ' The letters that stubs/attrib keeps for the path, as getfattr reads them; with "-R " those of
+    ' the folder and all it holds, one after another.
+    Private Function Atributos(caminho As String, Optional opcoes As String = "") As String
+        Dim info As New ProcessStartInfo("getfattr", "--only-values -m user.attrib " & opcoes & """" & caminho & """") With {
             .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}
         Using getfattr = Process.Start(info)
             Dim letras = getfattr.StandardOutput.ReadToEnd()
