@@ -51,7 +51,7 @@ Public Class Form1Tests
             Assert.Equal("Pasta Bloqueada com sucesso.", Clicar(janela.btnBloquear))
         End Using
         Assert.All(Itens(bloqueada), Sub(p) Assert.Equal("SH", Atributos(p)))
-        Assert.Equal(3004 * 2, Atributos(bloqueada, "-R ").Length)
+        Assert.Equal((3000 + Itens(bloqueada).Length) * 2, Atributos(bloqueada, "-R ").Length)
         Assert.False(IO.Directory.Exists(pasta))
         Assert.Equal("", Atributos(IO.Path.GetDirectoryName(pasta) & "/Outra"))
     End Sub
@@ -95,7 +95,7 @@ Public Class Form1Tests
         Return raiz & "/Pasta"
     End Function
 
-    ' The folder and all it holds.
+    ' The folder and the items PastaDeTeste names in it.
     Private Function Itens(pasta As String) As String()
         Return {pasta, pasta & "/a.txt", pasta & "/Sub", pasta & "/Sub/b.txt"}
     End Function
