@@ -32,8 +32,7 @@ Public Class Form1
         Try
             If fbd1.ShowDialog() <> DialogResult.OK Then Exit Sub
             txtPastaDestino.Text = fbd1.SelectedPath
-            Dim nomePasta = Path.GetFileName(fbd1.SelectedPath)
-            txtNomePasta.Text = nomePasta
+            txtNomePasta.Text = Path.GetFileName(fbd1.SelectedPath)
 
             ' Picking an already locked folder gives its plain path and name, which unlocking
             ' appends the identifier to.
